@@ -179,6 +179,8 @@ Public Class FormReplaceEdit
             ControlHexB.Enabled = False
 
             ControlDec.Text = ""
+            ControlDecB.Text = ""
+            ControlDecB.Enabled = False
 
         End If
 

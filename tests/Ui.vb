@@ -84,7 +84,30 @@ Module Ui
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
-    Public Function Box(form As Form, name As String) As TextBox
-        Return DirectCast(Global.fren.FormSearchEdit.FindControl(form, name), TextBox)
+    Public Function Find(form As Form, name As String) As Control
+        Return Global.fren.FormSearchEdit.FindControl(form, name)
     End Function
+
+    Public Function Box(form As Form, name As String) As TextBox
+        Return DirectCast(Find(form, name), TextBox)
+    End Function
+
+    ''' <summary>Types text into box, then moves the focus to the form's Cancel button.</summary>
+    Public Sub TypeAndLeave(box As Control, text As String)
+        box.Focus()
+        box.Text = text
+        Find(box.FindForm(), "ButtonCancel").Focus()
+    End Sub
+
+    ''' <summary>Clicks a control that has no PerformClick, such as a label.</summary>
+    Public Sub Click(control As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Runs act and checks that it shows a message box.</summary>
+    Public Sub ExpectMessage(act As Action)
+        Dim shown As String = ""
+        WhileOpen(act, Sub(box) shown = box.GetType().Name)
+        Assert.Equal("MessageBoxForm", shown)
+    End Sub
 End Module
