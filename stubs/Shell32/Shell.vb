@@ -53,13 +53,14 @@ Public Class Folder
     Private Function DateTaken(file As String) As String
         Dim taken As Date
         Try
-            Using stream As New IO.FileStream(file, IO.FileMode.Open, IO.FileAccess.Read), picture As Image = Image.FromStream(stream, False, False)
+            ' FromFile, not FromStream: only it reads the EXIF properties under Mono's libgdiplus.
+            Using picture As Image = Image.FromFile(file)
                 If Array.IndexOf(picture.PropertyIdList, ExifDateTimeOriginal) < 0 Then Return ""
                 Dim text As String = System.Text.Encoding.ASCII.GetString(picture.GetPropertyItem(ExifDateTimeOriginal).Value).TrimEnd(ChrW(0))
                 If Not Date.TryParseExact(text, "yyyy:MM:dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, taken) Then Return ""
             End Using
-        Catch ex As ArgumentException
-            ' Not an image.
+        Catch ex As OutOfMemoryException
+            ' GDI+'s answer for a file that is not an image.
             Return ""
         End Try
         Return taken.ToString(DateFormat)
