@@ -62,8 +62,7 @@ Public Class Form1
     ''' The shell's detail text for column id of file fn in folder dr.
     ''' </summary>
     Public Function GetDetailsID(dr As String, fn As String, id As Integer) As String
-        If Shell Is Nothing Then Shell = CreateObject("Shell.Application")
-        Dim folder As Object = Shell.NameSpace(dr)
+        Dim folder As Object = ShellFolder(dr)
         Return folder.GetDetailsOf(folder.ParseName(fn), id)
     End Function
 
@@ -71,8 +70,15 @@ Public Class Form1
     ''' The name of the shell's detail column id.
     ''' </summary>
     Public Function GetDetailsIDName(dr As String, fn As String, id As Integer) As String
+        Return ShellFolder(dr).GetDetailsOf(Nothing, id)
+    End Function
+
+    ''' <summary>
+    ''' The shell's folder object for dr; the shell object is created once.
+    ''' </summary>
+    Private Function ShellFolder(dr As String) As Object
         If Shell Is Nothing Then Shell = CreateObject("Shell.Application")
-        Return Shell.NameSpace(dr).GetDetailsOf(Nothing, id)
+        Return Shell.NameSpace(dr)
     End Function
 
     ''' <summary>
