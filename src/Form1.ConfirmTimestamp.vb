@@ -31,10 +31,10 @@ Public Class FormConfirmTimestamp
         dt = Form1.GetTakenTime(dr, fn, FileDetailsIDForRadio6)
         ds = Form1.GetDetailsIDName(dr, fn, FileDetailsIDForRadio6)
         LabelText6.Text = "(" + ds + ") " + Format(dt, "yyyy/MM/dd HH:mm:ss")
-        ' Set before the mask. "999" allows up to three digits.
-        MaskedTextBox6.Text = CStr(FileDetailsIDForRadio6)
+        ' Set after the mask, which would drop it under Mono. "999" allows up to three digits.
         MaskedTextBox6.Mask = "999"
         MaskedTextBox6.PromptChar = " "c
+        MaskedTextBox6.Text = CStr(FileDetailsIDForRadio6)
         ToolTip6 = New ToolTip()
         ToolTip6.SetToolTip(MaskedTextBox6, "数字（３ケタまで）を入力して下さい")
         'ここからラジオボタン選択の周りの処理

@@ -33,6 +33,7 @@ Public Class TimestampTests
                                                  Enumerable.Range(0, 6).Select(Function(i) Ui.Find(d, "RadioButton" & i).Text))
                                     ' ID 209 has no name here, and an empty value reads as Date.MinValue.
                                     Assert.Equal("() 0001/01/01 00:00:00", Ui.Find(d, "LabelText6").Text)
+                                    Assert.Equal("209", Ui.Find(d, "MaskedTextBox6").Text)
                                     DirectCast(Ui.Find(d, "RadioButton3"), RadioButton).PerformClick()
                                     Assert.Equal(3, main.TimestampFlag)
                                     DirectCast(Ui.Find(d, "RadioButton6"), RadioButton).PerformClick()
