@@ -135,7 +135,10 @@ Public Class FormTss
             If s(i) < "0"c Or "9"c < s(i) Then s = s.Remove(i, 1)
         Next i
         If s = "" Then s = "0"
-        SetSchemeNo(Integer.Parse(s))
+        ' A number too long for an Integer is past the last entry too.
+        Dim n As Integer
+        If Not Integer.TryParse(s, n) Then n = TssNum - 1
+        SetSchemeNo(n)
     End Sub
 
     Private Sub TextBoxFid_Leave(sender As Object, e As EventArgs) Handles TextBoxFid.Leave
@@ -146,8 +149,9 @@ Public Class FormTss
         Next i
         If s = "" Then s = "0"
         ' Digits only reach here, so n is never negative. The upper clamp keeps IDs at 999 or
-        ' less, for example "2x08" gives 208.
-        Dim n As Integer = Integer.Parse(s)
+        ' less, for example "2x08" gives 208; too many digits for an Integer give 999 too.
+        Dim n As Integer
+        If Not Integer.TryParse(s, n) Then n = 999
         If n < 0 Then n = 0
         If 999 < n Then n = 999
         TextBoxFid.Text = n.ToString()
@@ -197,7 +201,7 @@ Public Class FormTss
         Tss(Tssi) = 0
         TssFid(Tssi) = 208
         TssNum += 1
-        ComboBoxSchemeList.Items.Add("[.*]" & ComboBoxSchemes.Items.Item(0))
+        ComboBoxSchemeList.Items.Add("[.*] " & ComboBoxSchemes.Items.Item(0))
         ComboBoxSchemeList.SelectedIndex = Tssi
         ButtonAdd.Enabled = (TssNum <> Form1.TimestampSchemeMax)
         ButtonDelete.Enabled = 0 < TssNum
@@ -211,6 +215,7 @@ Public Class FormTss
             Exit Sub
         End If
         TssNum -= 1
+        ButtonAdd.Enabled = True
         ' Later entries shift down by one in all three arrays. SetSchemeNo then clamps Tssi if the
         ' last entry was removed.
         For i As Integer = Tssi To TssNum - 1
