@@ -36,6 +36,7 @@ Public Class FormReplaceEdit
 
         'Копируем значение строки для изменения из поля TextBoxReplace на Form1
         Se = Form1.TextBoxReplace.Text
+        Si = 0
 
         'Присваиваем начальные значения всем элементам формы
         ReflectLabels()
@@ -128,13 +129,13 @@ Public Class FormReplaceEdit
             ControlChar.Text = Se(Si + i)
 
             ' A zero high byte blanks and disables the B boxes. The other handlers read that
-            ' Enabled state to pick a one-byte rebuild with Chr or a two-byte rebuild with ChrW,
-            ' so it must always match the character shown.
+            ' Enabled state to pick a one-byte or a two-byte rebuild, so it must always match the
+            ' character shown.
             If asciiInt1 = 0 Then
 
                 'первый и второй байты
-                If asciiInt0 < 10 Then
-                    ' Values below 10 get a leading zero, for example 5 becomes "05".
+                If asciiInt0 < 16 Then
+                    ' Values below 16 get a leading zero, for example 5 becomes "05".
                     ControlHex.Text = "0" + Hex(asciiInt0)
                 Else
                     ControlHex.Text = Hex(asciiInt0)
@@ -148,7 +149,7 @@ Public Class FormReplaceEdit
             Else
 
                 'первый и второй байты
-                If asciiInt0 < 10 Then
+                If asciiInt0 < 16 Then
                     ControlHex.Text = "0" + Hex(asciiInt0)
                 Else
                     ControlHex.Text = Hex(asciiInt0)
@@ -156,7 +157,7 @@ Public Class FormReplaceEdit
                 ControlDec.Text = asciiInt0.ToString
 
                 'B байты 
-                If asciiInt1 < 10 Then
+                If asciiInt1 < 16 Then
                     ControlHexB.Text = "0" + Hex(asciiInt1)
                 Else
                     ControlHexB.Text = Hex(asciiInt1)
@@ -390,6 +391,8 @@ Public Class FormReplaceEdit
 
         Dim ControlHexB As TextBox = DirectCast(FindControl(Me, "TextBoxHex" + i.ToString + "B"), TextBox)
 
+        ' Keys do nothing while the box is empty.
+        If ControlHex.TextLength = 0 Then Return
         Dim byte1i As Integer
         byte1i = Convert.ToInt32(ControlHex.Text, 16)
 
@@ -405,8 +408,7 @@ Public Class FormReplaceEdit
             End If
 
             If Not ControlHexB.Enabled Then
-                ' Chr maps codes 128 to 255 through the current ANSI code page, unlike ChrW.
-                ChangeSeI(Si + i, Chr(byte1i))
+                ChangeSeI(Si + i, ChrW(byte1i))
             Else
                 'изменяем 2 байта
                 byte1i = byte1i + 256 * Convert.ToInt32(ControlHexB.Text, 16)
@@ -437,6 +439,7 @@ Public Class FormReplaceEdit
         Dim ControlHex As TextBox = DirectCast(FindControl(Me, "TextBoxHex" + i.ToString), TextBox)
 
 
+        If ControlHexB.TextLength = 0 Then Return
         Dim byte1i As Integer
         byte1i = Convert.ToInt32(ControlHexB.Text, 16)
 
@@ -536,7 +539,7 @@ Public Class FormReplaceEdit
         If Not ControlHexB.Enabled Then
             ' The Enabled state of the B box set by ReflectSeI decides whether the character is
             ' rebuilt from one byte or from two.
-            ChangeSeI(Si + i, Chr(byte1i))
+            ChangeSeI(Si + i, ChrW(byte1i))
         Else
             'изменяем 2 байта
             byte1i = byte1i + 256 * Convert.ToInt32(ControlHexB.Text, 16)
@@ -561,11 +564,17 @@ Public Class FormReplaceEdit
 
         Dim ControlHexB As TextBox = DirectCast(FindControl(Me, "TextBoxHex" + i.ToString + "B"), TextBox)
 
+        ' An emptied high-byte box leaves the character unchanged and shows it again.
+        If ControlHexB.TextLength = 0 Then
+            ReflectSeI(i)
+            Return
+        End If
+
         Dim byte1i As Integer
         byte1i = Convert.ToInt32(ControlHex.Text, 16)
 
         If Not ControlHexB.Enabled Then
-            ChangeSeI(Si + i, Chr(byte1i))
+            ChangeSeI(Si + i, ChrW(byte1i))
         Else
             'изменяем 2 байта
             byte1i = byte1i + 256 * Convert.ToInt32(ControlHexB.Text, 16)
@@ -670,7 +679,7 @@ Public Class FormReplaceEdit
                 End If
 
                 If Not ControlDecB.Enabled Then
-                    ChangeSeI(Si + i, Chr(byte1i))
+                    ChangeSeI(Si + i, ChrW(byte1i))
                 Else
                     'изменяем 2 байта
                     byte1i = byte1i + 256 * Convert.ToInt32(ControlDecB.Text, 10)
@@ -794,13 +803,19 @@ Public Class FormReplaceEdit
 
         Dim ControlDecB As TextBox = DirectCast(FindControl(Me, "TextBoxDec" + i.ToString + "B"), TextBox)
 
+        ' An emptied decimal box leaves the character unchanged and shows it again.
+        If ControlDec.TextLength = 0 Then
+            ReflectSeI(i)
+            Return
+        End If
+
         Dim byte1i As Integer
         byte1i = Convert.ToInt32(ControlDec.Text, 10)
 
         ' The same one-byte or two-byte choice as in the hex handlers, keyed on the B box's
         ' Enabled state.
         If Not ControlDecB.Enabled Then
-            ChangeSeI(Si + i, Chr(byte1i))
+            ChangeSeI(Si + i, ChrW(byte1i))
         Else
             byte1i = byte1i + 256 * Convert.ToInt32(ControlDecB.Text, 10)
             ChangeSeI(Si + i, ChrW(byte1i))
@@ -824,11 +839,16 @@ Public Class FormReplaceEdit
 
         Dim ControlDecB As TextBox = DirectCast(FindControl(Me, "TextBoxDec" + i.ToString + "B"), TextBox)
 
+        If ControlDecB.TextLength = 0 Then
+            ReflectSeI(i)
+            Return
+        End If
+
         Dim byte1i As Integer
         byte1i = Convert.ToInt32(ControlDec.Text, 10)
 
         If Not ControlDecB.Enabled Then
-            ChangeSeI(Si + i, Chr(byte1i))
+            ChangeSeI(Si + i, ChrW(byte1i))
         Else
             byte1i = byte1i + 256 * Convert.ToInt32(ControlDecB.Text, 10)
             ChangeSeI(Si + i, ChrW(byte1i))

@@ -14,8 +14,9 @@ Public Class FormSearchEdit
 
     Private Sub FormSearchEdit_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' The text is read on every Shown, so each showing starts from the current search box
-        ' contents.
+        ' contents, at its first character.
         Se = Form1.TextBoxSearch.Text
+        Si = 0
 
         ReflectLabels()
         ReflectSe()
@@ -90,11 +91,11 @@ Public Class FormSearchEdit
 
 
             ' The Enabled state of the high-byte boxes doubles as the flag for whether the
-            ' character needs a high byte; every handler picks Chr or ChrW from it.
+            ' character needs a high byte; every handler rebuilds from one byte or two by it.
             If nH = 0 Then
 
                 'Hex form
-                If nL < 10 Then
+                If nL < 16 Then
                     BoxHex.Text = "0" + Hex(nL)
                 Else
                     BoxHex.Text = Hex(nL)
@@ -110,7 +111,7 @@ Public Class FormSearchEdit
             Else
 
                 'Hex form
-                If nL < 10 Then
+                If nL < 16 Then
                     BoxHex.Text = "0" + Hex(nL)
                 Else
                     BoxHex.Text = Hex(nL)
@@ -120,7 +121,7 @@ Public Class FormSearchEdit
                 BoxDec.Text = nL.ToString
 
                 'High byte hex form
-                If nH < 10 Then
+                If nH < 16 Then
                     BoxHexB.Text = "0" + Hex(nH)
                 Else
                     BoxHexB.Text = Hex(nH)
@@ -154,11 +155,12 @@ Public Class FormSearchEdit
     End Sub
 
     ''' <summary>
-    ''' i is an absolute index into Se, not a slot number, and must be below Se.Length or Remove
-    ''' throws.
+    ''' i is an absolute index into Se, not a slot number. Indices at or past the end are ignored,
+    ''' so typing into a blank slot never lengthens Se.
     ''' </summary>
     Private Sub ChangeSeI(i As Integer, c As Char)
 
+        If i >= Se.Length Then Exit Sub
         Se = Se.Remove(i, 1)
         Se = Se.Insert(i, c)
 
@@ -278,6 +280,8 @@ Public Class FormSearchEdit
         Dim BoxHex As TextBox = CType(FindControl(Me, "TextBoxHex" + i.ToString), TextBox)
         Dim BoxHexB As TextBox = CType(FindControl(Me, "TextBoxHex" + i.ToString + "B"), TextBox)
 
+        ' Keys do nothing while the box is empty.
+        If BoxHex.TextLength = 0 Then Exit Sub
         j = Convert.ToInt32(BoxHex.Text, 16)
 
         ' Up and Down step only this byte and stop at 00 and FF; there is no carry into the other
@@ -290,9 +294,7 @@ Public Class FormSearchEdit
             End If
 
             If Not BoxHexB.Enabled Then
-                ' Chr goes through the system code page for values 128 to 255, so a single-byte
-                ' result can differ from ChrW of the same number.
-                ChangeSeI(Si + i, Chr(j))
+                ChangeSeI(Si + i, ChrW(j))
             Else
                 ' Recombines low + 256 * high, e.g. 42h + 256 * 30h = 3042h = 12354.
                 j = j + 256 * Convert.ToInt32(BoxHexB.Text, 16)
@@ -317,6 +319,7 @@ Public Class FormSearchEdit
         Dim BoxHex As TextBox = CType(FindControl(Me, "TextBoxHex" + i.ToString), TextBox)
         Dim BoxHexB As TextBox = CType(FindControl(Me, "TextBoxHex" + i.ToString + "B"), TextBox)
 
+        If BoxHexB.TextLength = 0 Then Exit Sub
         j = Convert.ToInt32(BoxHexB.Text, 16)
 
         If e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down Then
@@ -388,7 +391,7 @@ Public Class FormSearchEdit
         j = Convert.ToInt32(BoxHex.Text, 16)
 
         If Not BoxHexB.Enabled Then
-            ChangeSeI(Si + i, Chr(j))
+            ChangeSeI(Si + i, ChrW(j))
         Else
             j = j + 256 * Convert.ToInt32(BoxHexB.Text, 16)
 
@@ -410,10 +413,16 @@ Public Class FormSearchEdit
         Dim BoxHex As TextBox = CType(FindControl(Me, "TextBoxHex" + i.ToString), TextBox)
         Dim BoxHexB As TextBox = CType(FindControl(Me, "TextBoxHex" + i.ToString + "B"), TextBox)
 
+        ' An emptied high-byte box leaves the character unchanged and shows it again.
+        If BoxHexB.TextLength = 0 Then
+            ReflectSeI(i)
+            Exit Sub
+        End If
+
         j = Convert.ToInt32(BoxHex.Text, 16)
 
         If Not BoxHexB.Enabled Then
-            ChangeSeI(Si + i, Chr(j))
+            ChangeSeI(Si + i, ChrW(j))
         Else
             j = j + 256 * Convert.ToInt32(BoxHexB.Text, 16)
             ChangeSeI(Si + i, ChrW(j))
@@ -481,7 +490,7 @@ Public Class FormSearchEdit
                 End If
 
                 If Not BoxDecB.Enabled Then
-                    ChangeSeI(Si + i, Chr(j))
+                    ChangeSeI(Si + i, ChrW(j))
                 Else
                     j = j + 256 * Convert.ToInt32(BoxDecB.Text, 10)
 
@@ -569,13 +578,17 @@ Public Class FormSearchEdit
         Dim BoxDec As TextBox = CType(FindControl(Me, "TextBoxDec" + i.ToString), TextBox)
         Dim BoxDecB As TextBox = CType(FindControl(Me, "TextBoxDec" + i.ToString + "B"), TextBox)
 
-        ' Unlike the hex box, an emptied decimal box leaves the character unchanged.
-        If BoxDec.TextLength = 0 Then Exit Sub
+        ' Unlike the hex box, an emptied decimal box leaves the character unchanged and shows it
+        ' again.
+        If BoxDec.TextLength = 0 Then
+            ReflectSeI(i)
+            Exit Sub
+        End If
 
         j = Convert.ToInt32(BoxDec.Text, 10)
 
         If Not BoxDecB.Enabled Then
-            ChangeSeI(Si + i, Chr(j))
+            ChangeSeI(Si + i, ChrW(j))
         Else
             j = j + 256 * Convert.ToInt32(BoxDecB.Text, 10)
 
@@ -597,10 +610,15 @@ Public Class FormSearchEdit
         Dim BoxDec As TextBox = CType(FindControl(Me, "TextBoxDec" + i.ToString), TextBox)
         Dim BoxDecB As TextBox = CType(FindControl(Me, "TextBoxDec" + i.ToString + "B"), TextBox)
 
+        If BoxDecB.TextLength = 0 Then
+            ReflectSeI(i)
+            Exit Sub
+        End If
+
         j = Convert.ToInt32(BoxDec.Text, 10)
 
         If Not BoxDecB.Enabled Then
-            ChangeSeI(Si + i, Chr(j))
+            ChangeSeI(Si + i, ChrW(j))
         Else
             j = j + 256 * Convert.ToInt32(BoxDecB.Text, 10)
             ChangeSeI(Si + i, ChrW(j))

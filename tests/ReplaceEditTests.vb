@@ -35,4 +35,26 @@ Public Class ReplaceEditTests
                    Assert.Equal("あい", main.TextBoxReplace.Text)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub BlankSlotsAndEmptiedByteBoxesKeepTheStringAndBytesAreUtf16()
+        Ui.Run(Sub()
+                   Dim main = Ui.Main()
+                   main.TextBoxReplace.Text = "aあ"
+                   Ui.WhileOpen(Sub() main.ButtonReplaceEdit.PerformClick(),
+                                Sub(d)
+                                    Ui.Press(Ui.Box(d, "TextBoxHex5"), Keys.A)
+                                    Ui.TypeAndLeave(Ui.Box(d, "TextBoxDec5"), "")
+                                    Ui.TypeAndLeave(Ui.Box(d, "TextBoxDec1"), "")
+                                    Ui.TypeAndLeave(Ui.Box(d, "TextBoxDec1B"), "")
+                                    Ui.Box(d, "TextBoxHex1B").Text = ""
+                                    Ui.Press(Ui.Box(d, "TextBoxHex1B"), Keys.A)
+                                    Ui.TypeAndLeave(Ui.Box(d, "TextBoxHex1B"), "")
+                                    Assert.Equal({"あ", "42", "66", "30", "48"}, SearchEditTests.SlotTexts(d, 1))
+                                    Assert.Equal("aあ", Ui.Box(d, "TextBoxEdited").Text)
+                                    Ui.TypeAndLeave(Ui.Box(d, "TextBoxDec0"), "128")
+                                    Assert.Equal({ChrW(128), "80", "128", "", ""}, SearchEditTests.SlotTexts(d, 0))
+                                End Sub)
+               End Sub)
+    End Sub
 End Class

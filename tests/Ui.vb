@@ -104,6 +104,11 @@ Module Ui
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Presses key in control, as far as its KeyDown handlers see.</summary>
+    Public Sub Press(control As Control, key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyEventArgs(key)})
+    End Sub
+
     ''' <summary>Runs act and checks that it shows a message box.</summary>
     Public Sub ExpectMessage(act As Action)
         Dim shown As String = ""
