@@ -35,7 +35,9 @@ Public Class FormConfirmTimestamp
         MaskedTextBox6.Mask = "999"
         MaskedTextBox6.PromptChar = " "c
         MaskedTextBox6.Text = CStr(FileDetailsIDForRadio6)
-        ToolTip6 = New ToolTip()
+        ' In the form's container, so the tooltip is released with the form.
+        components = New System.ComponentModel.Container()
+        ToolTip6 = New ToolTip(components)
         ToolTip6.SetToolTip(MaskedTextBox6, "数字（３ケタまで）を入力して下さい")
         'ここからラジオボタン選択の周りの処理
         Select Case Form1.TimestampFlag
