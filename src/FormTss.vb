@@ -175,14 +175,14 @@ Public Class FormTss
     Private Sub LabelArrowLeft_Click(sender As Object, e As EventArgs) Handles LabelArrowLeft.Click
         If 0 < Tssi Then
             Tssi -= 1
-            SetSchemeNo(Integer.Parse(Tssi))
+            SetSchemeNo(Tssi)
         End If
     End Sub
 
     Private Sub LabelArrowRight_Click(sender As Object, e As EventArgs) Handles LabelArrowRight.Click
         If Tssi < (TssNum - 1) Then
             Tssi += 1
-            SetSchemeNo(Integer.Parse(Tssi))
+            SetSchemeNo(Tssi)
         End If
     End Sub
 
