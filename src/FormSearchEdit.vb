@@ -80,7 +80,6 @@ Public Class FormSearchEdit
 
             'Take char
             Dim c As Char = Se(Si + i)
-            Dim n As Integer = Asc(Se(Si + i))
             ' Splits the UTF-16 code unit into bytes, e.g. U+3042 = 12354 gives nH = 48 (30h) and
             ' nL = 66 (42h).
             Dim nH As Integer = AscW(c) \ 256
@@ -687,9 +686,5 @@ Public Class FormSearchEdit
         Return (&H30 <= Asc(c)) And (Asc(c) <= &H39)
 
     End Function
-
-    Private Sub MenuStrip1_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs)
-
-    End Sub
 
 End Class
