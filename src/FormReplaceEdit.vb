@@ -116,31 +116,31 @@ Public Class FormReplaceEdit
             SeI = Se(Si + i)
 
             '2 байта
-            Dim asciiInt As Integer
-            asciiInt = AscW(SeI)
+            Dim charCode As Integer
+            charCode = AscW(SeI)
 
-            Dim asciiInt0 As Integer
-            Dim asciiInt1 As Integer
+            Dim lowByte As Integer
+            Dim highByte As Integer
             ' Splits the UTF-16 code into high and low bytes. For example, code 1046 (0x0416)
             ' gives high 4 and low 22 (0x16).
-            asciiInt1 = asciiInt \ 256
-            asciiInt0 = asciiInt Mod 256
+            highByte = charCode \ 256
+            lowByte = charCode Mod 256
 
             ControlChar.Text = Se(Si + i)
 
             ' A zero high byte blanks and disables the B boxes. The other handlers read that
             ' Enabled state to pick a one-byte or a two-byte rebuild, so it must always match the
             ' character shown.
-            If asciiInt1 = 0 Then
+            If highByte = 0 Then
 
                 'первый и второй байты
-                If asciiInt0 < 16 Then
+                If lowByte < 16 Then
                     ' Values below 16 get a leading zero, for example 5 becomes "05".
-                    ControlHex.Text = "0" + Hex(asciiInt0)
+                    ControlHex.Text = "0" + Hex(lowByte)
                 Else
-                    ControlHex.Text = Hex(asciiInt0)
+                    ControlHex.Text = Hex(lowByte)
                 End If
-                ControlDec.Text = asciiInt0.ToString
+                ControlDec.Text = lowByte.ToString
                 ControlHexB.Text = ""
                 ControlDecB.Text = ""
                 ControlHexB.Enabled = False
@@ -149,20 +149,20 @@ Public Class FormReplaceEdit
             Else
 
                 'первый и второй байты
-                If asciiInt0 < 16 Then
-                    ControlHex.Text = "0" + Hex(asciiInt0)
+                If lowByte < 16 Then
+                    ControlHex.Text = "0" + Hex(lowByte)
                 Else
-                    ControlHex.Text = Hex(asciiInt0)
+                    ControlHex.Text = Hex(lowByte)
                 End If
-                ControlDec.Text = asciiInt0.ToString
+                ControlDec.Text = lowByte.ToString
 
                 'B байты 
-                If asciiInt1 < 16 Then
-                    ControlHexB.Text = "0" + Hex(asciiInt1)
+                If highByte < 16 Then
+                    ControlHexB.Text = "0" + Hex(highByte)
                 Else
-                    ControlHexB.Text = Hex(asciiInt1)
+                    ControlHexB.Text = Hex(highByte)
                 End If
-                ControlDecB.Text = asciiInt1.ToString
+                ControlDecB.Text = highByte.ToString
 
 
                 ControlHexB.Enabled = True
@@ -242,13 +242,13 @@ Public Class FormReplaceEdit
         If isReflecting Then Return
 
         'Поле, в котором изменяется символ
-        Dim sender As TextBox
-        sender = DirectCast(FindControl(Me, "TextBoxChar" + i.ToString), TextBox)
+        Dim ControlChar As TextBox
+        ControlChar = DirectCast(FindControl(Me, "TextBoxChar" + i.ToString), TextBox)
 
-        If sender.TextLength = 0 Then
+        If ControlChar.TextLength = 0 Then
 
             'Отменяем изменение
-            sender.Text = Se(Si + i)
+            ControlChar.Text = Se(Si + i)
 
         Else
 
@@ -256,17 +256,17 @@ Public Class FormReplaceEdit
             ' or past the end.
             If Se.Length = 0 Then
                 ' Only the first character of the box is kept.
-                Se = sender.Text(0)
+                Se = ControlChar.Text(0)
             Else
                 'Изменяем символ на новый
-                ChangeSeI(Si + i, sender.Text(0))
+                ChangeSeI(Si + i, ControlChar.Text(0))
             End If
 
             'Отражаем изменения на форме
             ReflectSeI(i)
 
             'выделяем editbox
-            sender.SelectAll()
+            ControlChar.SelectAll()
 
         End If
 
